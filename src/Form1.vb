@@ -1,5 +1,10 @@
 Public Class Form1
+    'set by the first of the windows' Disposed handlers, so that each close runs them once
+    Friend Shared Quitting As Boolean
+
     Private Sub Form1_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        If Quitting Then Exit Sub
+        Quitting = True
         Me.Dispose()
         Form2.Dispose()
         Form3.Dispose()

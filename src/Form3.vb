@@ -2,6 +2,8 @@ Public Class Form3
 
     Private Sub Form3_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         'when the program is being closed make sure to unload each form
+        If Form1.Quitting Then Exit Sub
+        Form1.Quitting = True
         Form1.Dispose()
         Form2.Dispose()
         Me.Dispose()
