@@ -47,9 +47,9 @@ Public Class Form1
         On Error Resume Next
 
         If CheckBox1.Checked = True Then WebBrowser1.Top = -85
-        If CheckBox1.Checked = True Then Me.txtUrl.Text = "pbx" & Me.TextBox1.Text & ".pbxhost.example/app/basic_operator_panel/index.php?username=" & Me.TextBox2.Text & "&password=" & Me.TextBox3.Text
+        If CheckBox1.Checked = True Then Me.txtUrl.Text = "pbx" & Me.TextBox1.Text & ".pbxhost.example/app/basic_operator_panel/index.php?username=" & System.Uri.EscapeDataString(Me.TextBox2.Text) & "&password=" & System.Uri.EscapeDataString(Me.TextBox3.Text)
 
-        If CheckBox1.Checked = False Then Me.txtUrl.Text = "pbx" & Me.TextBox1.Text & ".pbxhost.example/app/active_extensions/active_extensions.php?username=" & Me.TextBox2.Text & "&password=" & Me.TextBox3.Text
+        If CheckBox1.Checked = False Then Me.txtUrl.Text = "pbx" & Me.TextBox1.Text & ".pbxhost.example/app/active_extensions/active_extensions.php?username=" & System.Uri.EscapeDataString(Me.TextBox2.Text) & "&password=" & System.Uri.EscapeDataString(Me.TextBox3.Text)
         If CheckBox1.Checked = False Then WebBrowser1.Top = -150
 
 
@@ -86,9 +86,9 @@ Public Class Form1
         WriteINI("System", "view", CStr(CInt(CheckBox1.CheckState)), path)
         If CheckBox1.Checked = True Then WebBrowser1.Top = -85
 
-        If CheckBox1.Checked = True Then Me.txtUrl.Text = "pbx" & Me.TextBox1.Text & ".pbxhost.example/app/basic_operator_panel/index.php?username=" & Me.TextBox2.Text & "&password=" & Me.TextBox3.Text
+        If CheckBox1.Checked = True Then Me.txtUrl.Text = "pbx" & Me.TextBox1.Text & ".pbxhost.example/app/basic_operator_panel/index.php?username=" & System.Uri.EscapeDataString(Me.TextBox2.Text) & "&password=" & System.Uri.EscapeDataString(Me.TextBox3.Text)
 
-        If CheckBox1.Checked = False Then Me.txtUrl.Text = "pbx" & Me.TextBox1.Text & ".pbxhost.example/app/active_extensions/active_extensions.php?username=" & Me.TextBox2.Text & "&password=" & Me.TextBox3.Text
+        If CheckBox1.Checked = False Then Me.txtUrl.Text = "pbx" & Me.TextBox1.Text & ".pbxhost.example/app/active_extensions/active_extensions.php?username=" & System.Uri.EscapeDataString(Me.TextBox2.Text) & "&password=" & System.Uri.EscapeDataString(Me.TextBox3.Text)
 
         If CheckBox1.Checked = False Then WebBrowser1.Top = -150
 

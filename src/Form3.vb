@@ -77,7 +77,7 @@ Public Class Form3
 
         'create the url used to log in to the website
 
-        txtUrl.Text = ("pbx" & TextBox1.Text & ".melvenia.com/app/basic_operator_panel/index.php?username=" & TextBox2.Text & "&password=" & TextBox3.Text)
+        txtUrl.Text = ("pbx" & TextBox1.Text & ".pbxhost.example/app/basic_operator_panel/index.php?username=" & Uri.EscapeDataString(TextBox2.Text) & "&password=" & Uri.EscapeDataString(TextBox3.Text))
         'this is the URL for the webbrowser
         WebBrowser1.Url = New Uri("https://" & txtUrl.Text)
 

@@ -1,6 +1,6 @@
 Public Class LineStatusViewTests
-    Const Account As String = "accnum=123 user=alice password=pw "
-    Const Query As String = "?username=alice&password=pw"
+    Const Account As String = "accnum=123 user=alice password=p&w#1 "
+    Const Query As String = "?username=alice&password=p%26w%231"
 
     <Fact>
     Sub StartBringsUpForm1AsMainWindow()
@@ -60,8 +60,7 @@ Public Class LineStatusViewTests
                 Assert.False(forms.Form1.Visible)
                 Assert.True(forms.Form3.Visible)
                 Assert.Equal(305, forms.Form3.Height)
-                Assert.StartsWith("pbx123.", forms.Form3.txtUrl.Text)
-                Assert.EndsWith("/app/basic_operator_panel/index.php" & Query, forms.Form3.txtUrl.Text)
+                Assert.Equal("pbx123.pbxhost.example/app/basic_operator_panel/index.php" & Query, forms.Form3.txtUrl.Text)
             End Sub)
     End Sub
 
@@ -100,7 +99,7 @@ Public Class LineStatusViewTests
                 If size = "12" Then forms.Form3.SettingsToolStripMenuItem.PerformClick()
                 With forms.Form2
                     Assert.True(.Visible)
-                    Assert.Equal({"123", "alice", "pw", size}, {.TextBox1.Text, .TextBox2.Text, .TextBox3.Text, .TextBox4.Text})
+                    Assert.Equal({"123", "alice", "p&w#1", size}, {.TextBox1.Text, .TextBox2.Text, .TextBox3.Text, .TextBox4.Text})
                 End With
             End Sub)
     End Sub
