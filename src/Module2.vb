@@ -18,11 +18,10 @@ Module Module2
     ' this function will be used to load the variables from the ini file
     Public Function ReadINI(ByVal iSection As String, ByVal iKeyName As String, ByVal iFileName As String)
         Dim strTemp As StringBuilder
-        Dim iResultOfRead As Integer
         ' this try will be used to see if the file can be read 
         Try
             strTemp = New StringBuilder(1024)
-            iResultOfRead = GetPrivateProfileString(iSection, iKeyName, "", strTemp, strTemp.Capacity, iFileName)
+            GetPrivateProfileString(iSection, iKeyName, "", strTemp, strTemp.Capacity, iFileName)
             Return strTemp.ToString
         Catch ex As Exception ' you can remove this however it will not stop with a windows exception 
             MsgBox(ex.Message)
@@ -31,10 +30,9 @@ Module Module2
     End Function
 
     Public Sub WriteINI(ByVal iSection As String, ByVal iKeyName As String, ByVal iNewString As String, ByVal iFileName As String)
-        Dim iResult As String
         ' this try will be used to see if the file can be written to
         Try
-            iResult = WritePrivateProfileString(iSection, iKeyName, iNewString, iFileName)
+            WritePrivateProfileString(iSection, iKeyName, iNewString, iFileName)
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
