@@ -14,22 +14,16 @@ Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         On Error Resume Next
         Dim path As String
-        Dim value As String
         path = "c:\officephones\settings.ini"
-        value = CStr(ReadINI("System", "accnum", path))
-        Me.TextBox1.Text = value
+        Me.TextBox1.Text = ReadINI("System", "accnum", path)
 
-        value = CStr(ReadINI("System", "user", path))
-        Me.TextBox2.Text = value
+        Me.TextBox2.Text = ReadINI("System", "user", path)
 
-        value = CStr(ReadINI("System", "password", path))
-        Me.TextBox3.Text = value
+        Me.TextBox3.Text = ReadINI("System", "password", path)
 
-        value = CStr(ReadINI("System", "size", path))
-        Me.TextBox4.Text = value
+        Me.TextBox4.Text = ReadINI("System", "size", path)
 
-        value = CStr(ReadINI("System", "url", path))
-        Me.txtUrl.Text = value
+        Me.txtUrl.Text = ReadINI("System", "url", path)
 
         Me.CheckBox1.CheckState = CInt(ReadINI("System", "view", path))
         If CheckBox1.Checked = True Then WebBrowser1.Top = -85
@@ -119,22 +113,16 @@ Public Class Form1
         On Error Resume Next
 
         Dim path As String
-        Dim value As String
         path = "c:\officephones\settings.ini"
-        value = CStr(ReadINI("System", "accnum", path))
-        Me.TextBox1.Text = value
+        Me.TextBox1.Text = ReadINI("System", "accnum", path)
 
-        value = CStr(ReadINI("System", "user", path))
-        Me.TextBox2.Text = value
+        Me.TextBox2.Text = ReadINI("System", "user", path)
 
-        value = CStr(ReadINI("System", "password", path))
-        Me.TextBox3.Text = value
+        Me.TextBox3.Text = ReadINI("System", "password", path)
 
-        value = CStr(ReadINI("System", "size", path))
-        Me.TextBox4.Text = value
+        Me.TextBox4.Text = ReadINI("System", "size", path)
 
-        value = CStr(ReadINI("System", "url", path))
-        Me.txtUrl.Text = value
+        Me.txtUrl.Text = ReadINI("System", "url", path)
 
         Me.CheckBox1.CheckState = CInt(ReadINI("System", "view", path))
         If CheckBox1.Checked = True Then WebBrowser1.Top = -85
